@@ -28,10 +28,10 @@ Partial Module CodeAlg
                 ' Memory4 still holds the file's original path after the rename above, so the
                 ' companion is looked up under its old name.
                 If returnBoolean(UCase(RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Existfile(RunProj.GetObjFromUniqName("Window1.Memory4").Props.Value & ".tag")) = UCase("Yes")) Then
-                    RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Rename(RunProj.GetObjFromUniqName("Window1.Memory4").Props.Value, RunProj.GetObjFromUniqName("Window1.Memory5").Props.Value & RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Getextension(RunProj.GetObjFromUniqName("Window1.Memory4").Props.Value) & ".tag")
+                    RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Rename(RunProj.GetObjFromUniqName("Window1.Memory4").Props.Value & ".tag", RunProj.GetObjFromUniqName("Window1.Memory5").Props.Value & RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Getextension(RunProj.GetObjFromUniqName("Window1.Memory4").Props.Value) & ".tag")
                 End If
                 If returnBoolean(UCase(RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Existfile(RunProj.GetObjFromUniqName("Window1.Memory4").Props.Value & ".auth")) = UCase("Yes")) Then
-                    RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Rename(RunProj.GetObjFromUniqName("Window1.Memory4").Props.Value, RunProj.GetObjFromUniqName("Window1.Memory5").Props.Value & RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Getextension(RunProj.GetObjFromUniqName("Window1.Memory4").Props.Value) & ".auth")
+                    RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Rename(RunProj.GetObjFromUniqName("Window1.Memory4").Props.Value & ".auth", RunProj.GetObjFromUniqName("Window1.Memory5").Props.Value & RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Getextension(RunProj.GetObjFromUniqName("Window1.Memory4").Props.Value) & ".auth")
                 End If
                 ' The companion folder is the file's full original path followed by "+".
                 If returnBoolean(UCase(RunProj.GetObjFromUniqName("_Useful objects._Files and paths").Props.Existpath(RunProj.GetObjFromUniqName("Window1.Memory4").Props.Value & "+")) = UCase("Yes")) Then

@@ -129,4 +129,41 @@ Public Class ProgramTests
                        Assert.IsTrue(Window10Window10.Visible)
                    End Sub)
     End Sub
+
+    <Test>
+    Public Sub StartNumbersTheFilesWithTheirCompanions()
+        Dim originals As String() = {"a.jpg", "a.jpg.tag", "a.jpg.auth", "b.jpg", "c.jpg"}
+        For Each name As String In originals
+            File.WriteAllText(name, name)
+        Next
+        Directory.CreateDirectory("a.jpg+")
+        RunProgram(Sub()
+                       Type(Window10Text10, folder & "/*.jpg")
+                       Type(Window10Text20, "10")
+                       Window10Button10.PerformClick()
+                       Assert.AreEqual(119, Window10Window10.ClientSize.Height)
+                       Assert.AreEqual({88, 88}, {Window10Button10.Top, Window10Button20.Top})
+                       Assert.IsTrue(Window10Progress_bar10.Visible And Window10Label30.Visible)
+                       Assert.AreEqual(0, Window10Progress_bar10.Value)
+                       Assert.AreEqual("0%", Window10Label30.Text)
+                   End Sub)
+        Dim numbered As String() = {"10.jpg", "10.jpg.tag", "10.jpg.auth", "11.jpg", "12.jpg"}
+        For i As Integer = 0 To numbered.Length - 1
+            Assert.AreEqual(originals(i), File.ReadAllText(numbered(i)), numbered(i))
+        Next
+        Assert.IsTrue(Directory.Exists("10.jpg+"))
+        Assert.AreEqual(6, Directory.GetFileSystemEntries(folder).Length)
+    End Sub
+
+    <Test>
+    Public Sub StartWithAPathOfNoFilesRenamesNothing()
+        File.WriteAllText("notes.txt", "")
+        RunProgram(Sub()
+                       Type(Window10Text10, folder & "/*.jpg")
+                       Type(Window10Text20, "1")
+                       Window10Button10.PerformClick()
+                       Assert.AreEqual("0%", Window10Label30.Text)
+                   End Sub)
+        Assert.AreEqual({IO.Path.Combine(folder, "notes.txt")}, Directory.GetFileSystemEntries(folder))
+    End Sub
 End Class
