@@ -53,4 +53,26 @@ Partial Module CodeAlg
         End If
     End Sub
 
+    Public Sub Window10Button20_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10Button20.Click
+        If RunProj.isINITIALIZATED = True Then
+        Else
+            Dim sobyt As New PropertysSobyt(Window10Button20.MyObj, e, Nothing, "Click")
+            ' Window1 is the main form, so its FormClosing handler ends the program.
+            RunProj.GetObjFromUniqName("Window1.Window1").Close()
+            sobyt.Zavershit()
+        End If
+    End Sub
+
+    Public Sub Window10Button30_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Window10Button30.Click
+        If RunProj.isINITIALIZATED = True Then
+        Else
+            Dim sobyt As New PropertysSobyt(Window10Button30.MyObj, e, Nothing, "Click")
+            ' Text1 takes the folder only when the user chose one; a cancelled dialog leaves it as it was.
+            If returnBoolean(UCase(RunProj.GetObjFromUniqName("Window1.Path dialog1").Props.Showdialog()) = UCase("Yes")) Then
+                RunProj.GetObjFromUniqName("Window1.Text1").Props.Text = RunProj.GetObjFromUniqName("Window1.Path dialog1").Props.SelectedPath
+            End If
+            sobyt.Zavershit()
+        End If
+    End Sub
+
 End Module

@@ -166,4 +166,12 @@ Public Class ProgramTests
                    End Sub)
         Assert.AreEqual({IO.Path.Combine(folder, "notes.txt")}, Directory.GetFileSystemEntries(folder))
     End Sub
+
+    <Test>
+    Public Sub CancelClosesWindow1()
+        RunProgram(Sub()
+                       Window10Button20.PerformClick()
+                       Assert.IsTrue(Window10Window10.IsDisposed)
+                   End Sub)
+    End Sub
 End Class
