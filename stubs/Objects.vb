@@ -95,12 +95,11 @@ Public Class runProgressBar
     End Sub
 End Class
 
-''' <summary>A path dialog: a folder browser that a handler opens.</summary>
-Public Class runPathDialog
+''' <summary>An object that no form shows: a control for its name, its place and its events.</summary>
+Public Class runObject
     Inherits Control
     Public Shadows Event Created(sender As Object, e As EventArgs)
     Public MyObj As Wrapper
-    Public ReadOnly Props As New DialogProps(Me)
 
     Public Sub Load()
     End Sub
@@ -110,19 +109,16 @@ Public Class runPathDialog
     End Sub
 End Class
 
+''' <summary>A path dialog: a folder browser that a handler opens.</summary>
+Public Class runPathDialog
+    Inherits runObject
+    Public ReadOnly Props As New DialogProps(Me)
+End Class
+
 ''' <summary>A memory cell: holds one value, text or a number.</summary>
 Public Class runMemory
-    Inherits Control
-    Public Shadows Event Created(sender As Object, e As EventArgs)
-    Public MyObj As Wrapper
+    Inherits runObject
     Public ReadOnly Props As New Props(Me)
-
-    Public Sub Load()
-    End Sub
-
-    Public Sub RaiseCreate()
-        RaiseEvent Created(Me, EventArgs.Empty)
-    End Sub
 End Class
 
 ''' <summary>A useful object of the form "_Useful objects": files and paths, text and the like.</summary>

@@ -11,18 +11,12 @@ Public Module peremens
     End Function
 
     Public Function YesNo(value As Boolean) As String
-        Return If(value, trans("Да"), trans("Нет"))
+        Return If(value, "Yes", "No")
     End Function
 
-    ''' <summary>The library's own words in the program's, which are English.</summary>
+    ''' <summary>The library's own word in the program's, which are English.</summary>
     Public Function trans(word As String) As String
-        Select Case word
-            Case "Да"
-                Return "Yes"
-            Case "Нет"
-                Return "No"
-        End Select
-        Return word
+        Return If(word = "Да", "Yes", word)
     End Function
 
     ''' <summary>A property's value as the generated code gives it, in the program's words.</summary>
