@@ -241,7 +241,7 @@ Partial Module CodeAlg
         Window10Window10.Props.Text = perevesti("File Enumerator", True)
         Window10Window10.Props.ToolTip = perevesti("", True)
         Window10Window10.Props.TopMost = perevesti("No", True)
-        Window10Window10.Props.TransparentcyKey = perevesti("Nothing", True)
+        Window10Window10.Props.TransparencyKey = perevesti("Nothing", True)
 
         Window10Window10.StatusTemp = "Normal"
         Window10Window10.Props.X = perevesti("0", True)

@@ -190,7 +190,7 @@ Public Class Props
     Public Property TextPosition As Object
     Public Property ToolTip As Object
     Public Property TopMost As Object
-    Public Property TransparentcyKey As Object
+    Public Property TransparencyKey As Object
     Public Property WordWrap As Object
 End Class
 
